@@ -377,10 +377,8 @@ Namespace ASP
             Dim footerEnd As LiteralControl
             Dim parser As IParserAccessor
             ' Both dimensions are 100% so the panel fills the form, which itself fills the dialog.
-            Dim size As Unit = New Unit(100.0R, UnitType.Percentage)
-            panel.Width = size
-            size = New Unit(100.0R, UnitType.Percentage)
-            panel.Height = size
+            panel.Width = New Unit(100.0R, UnitType.Percentage)
+            panel.Height = New Unit(100.0R, UnitType.Percentage)
             panel.CssClass = "mainPanel"
             ' The panel's children open innerPageContainer and also close it, together with the
             ' footer. The outer container opened in the form stays outside the panel.
